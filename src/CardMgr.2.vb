@@ -166,6 +166,23 @@ Partial Public Class CardMgr
         If Not suppresserr Then PN532Valid()
     End Sub
 
+    ' Opens the port last chosen in select_port_box, whose name My.Settings.ComPort keeps.
+    Private Function LastPort() As Boolean
+        If Not COMPort.IsOpen AndAlso My.Settings.ComPort <> "" Then
+            Try
+                COMPort.PortName = My.Settings.ComPort
+                COMPort.Open()
+            Catch ex As Exception
+                PollBtn.Text = "Poll Error"
+            End Try
+        End If
+        Return COMPort.IsOpen
+    End Function
+
+    Private Sub close_port()
+        If COMPort.IsOpen Then COMPort.Close()
+    End Sub
+
     ' Routine to send a command to the Target
     Private Sub Transmit()
         ' Cleared before sending so a reply to an earlier command is not taken as this one's.

@@ -252,6 +252,18 @@ Partial Public Class CardMgr
 
     End Sub
 
+    ' One row per game, so that ShowInTargetList can replace row GameMode.
+    Private Sub PopulateEmptyList()
+        If ListView1.Columns.Count = 0 Then
+            For Each title In {"Game", "Loaded", "Used", "Balance"}
+                ListView1.Columns.Add(title, If(title = "Game", 140, 80))
+            Next
+        End If
+        For Each game In GameComboBox.Items
+            ListView1.Items.Add(New ListViewItem({game, "", "", ""}))
+        Next
+    End Sub
+
     Private Sub NoTagPoll()
         PollBtn.Text = "Polling"
         maifare_in = False
@@ -626,6 +638,30 @@ Partial Public Class CardMgr
                 NoTagPoll()
         End Select
         Timer1.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' After each written sector: a sale or a clear gets a line in the log (Used, Amount, UID,
+    ''' Added, Date, Game, Name, Phone) and a sale a line in the Open Cards List (UID|Added|Date|
+    ''' Game|Name|Phone). Clear All and Erase Card log nothing and take the card's lines out.
+    ''' </summary>
+    Private Sub WriteLogLine()
+        If clearallf Or EraseFlag Then
+            EraseFlag = False
+            RecentTextBox.Text = String.Concat(RecentTextBox.Lines.Where(Function(line) line <> "" AndAlso Not line.StartsWith(UID & "|")).Select(Function(line) line & vbCrLf))
+        Else
+            Dim added As Integer = If(SellClearF, Val(TargetsComboBox.Text), 0)
+            Dim used As Integer = If(SellClearF, 0, Val(ChargeTextBox.Text))
+            Dim day As String = Format(Today, "MM/dd/yyyy")
+            LogStr = String.Join(vbTab, used, Format((added + used) * TargetPrice, "0.00"), UID, added, day, GameComboBox.Text, TagNameMTB.Text.Trim, PhoneMTB.Text)
+            IO.File.AppendAllText(LogForm.fileNameWithPath, LogStr & vbCrLf)
+            If Not SellClearF Then Exit Sub
+            ActiveStr = String.Join("|", UID, added, day, GameComboBox.Text, TagNameMTB.Text.Trim, PhoneMTB.Text)
+            RecentTextBox.AppendText(ActiveStr & vbCrLf)
+        End If
+        Dim sw3 As New System.IO.StreamWriter(RecentfileWithPath, False)
+        sw3.Write(RecentTextBox.Text)
+        sw3.Close()
     End Sub
 
     ''' <summary>
