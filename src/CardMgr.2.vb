@@ -144,6 +144,8 @@ Partial Public Class CardMgr
         ' Set timeout flag
         rsps_toflag = True
         Do
+            ' Mono never raises DataReceived, so there Receiver is called here once bytes wait.
+            If OnMono AndAlso Not rx_flag AndAlso COMPort.BytesToRead > 0 Then Receiver(COMPort, Nothing)
             ' Clear Timeout flag when rx_flag shows us that we got something
             If rx_flag Then
                 ' rsps_toflag stays True when nothing arrives; PN532_cmd then sends nothing
@@ -166,6 +168,8 @@ Partial Public Class CardMgr
         If Not suppresserr Then PN532Valid()
     End Sub
 
+    Private ReadOnly OnMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
     ' Opens the port last chosen in select_port_box, whose name My.Settings.ComPort keeps.
     Private Function LastPort() As Boolean
         If Not COMPort.IsOpen AndAlso My.Settings.ComPort <> "" Then
@@ -181,6 +185,18 @@ Partial Public Class CardMgr
 
     Private Sub close_port()
         If COMPort.IsOpen Then COMPort.Close()
+    End Sub
+
+    Private Sub select_port_box_SelectedIndexChanged(sender As Object, e As EventArgs) Handles select_port_box.SelectedIndexChanged
+        Stop_Poll()
+        close_port()
+        My.Settings.ComPort = select_port_box.Text
+        If LastPort() Then PN532_SoftStart() Else MsgBox("Cannot open " & select_port_box.Text, MsgBoxStyle.Exclamation)
+    End Sub
+
+    Private Sub disconnect_button_Click(sender As Object, e As EventArgs) Handles disconnect_button.Click
+        Stop_Poll()
+        close_port()
     End Sub
 
     ' Routine to send a command to the Target

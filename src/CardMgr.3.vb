@@ -225,8 +225,8 @@ Partial Public Class CardMgr
                 OldStatus = GameComboBox.Items(lastgameindex)
                 GameComboBox.Text = OldStatus
             Else
-                ' Moving to 3 and back makes index 0 fire even when it was already selected.
-                GameComboBox.SelectedIndex = 3
+                ' Moving to the last game and back makes index 0 fire even when it was already selected.
+                GameComboBox.SelectedIndex = gamesettable
                 GameComboBox.SelectedIndex = 0
                 If PN532_errflag Then Timer1.Enabled = True : Exit Sub
                 OldStatus = GameComboBox.Items(0)
@@ -252,6 +252,25 @@ Partial Public Class CardMgr
 
     End Sub
 
+    Private Sub CardMgr_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LoadSettings()
+        select_port_box.Items.AddRange(System.IO.Ports.SerialPort.GetPortNames())
+        If IO.File.Exists(RecentfileWithPath) Then RecentTextBox.Text = IO.File.ReadAllText(RecentfileWithPath)
+        GameComboBox.SelectedIndex = 0
+        PopulateEmptyList()
+    End Sub
+
+    Private Sub LoadSettings()
+        MaxSell = My.Settings.MaxPerTag
+        readonly_flag = My.Settings.Read_Only
+        voicecard = My.Settings.SKVoice
+        uniflag = My.Settings.UniPrice
+    End Sub
+
+    Private Sub CardMgr_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+        If LastPort() Then PN532_SoftStart()
+    End Sub
+
     ' One row per game, so that ShowInTargetList can replace row GameMode.
     Private Sub PopulateEmptyList()
         If ListView1.Columns.Count = 0 Then
@@ -262,6 +281,16 @@ Partial Public Class CardMgr
         For Each game In GameComboBox.Items
             ListView1.Items.Add(New ListViewItem({game, "", "", ""}))
         Next
+    End Sub
+
+    ' Each game has its own sector after the customer sector.
+    Private Sub GameComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles GameComboBox.SelectedIndexChanged
+        GameMode = GameComboBox.SelectedIndex
+        LoadPrices()
+        If maifare_in Then
+            EnDisFields()
+            ReadSector(CUST_SECTOR + 1 + GameMode)
+        End If
     End Sub
 
     Private Sub NoTagPoll()
@@ -411,6 +440,11 @@ Partial Public Class CardMgr
             LED1.BackColor = Color.WhiteSmoke
         End If
         If PollBtn.Text = "Paused" Then LED1.BackColor = Color.Red
+        If PollBtn.Text = "Polling" OrElse PollBtn.Text = "Detected" Then PollForTag()
+    End Sub
+
+    Private Sub PollDebugButton_Click(sender As Object, e As EventArgs) Handles PollDebugButton.Click
+        PollForTag()
     End Sub
 
     Private Sub TargetsComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TargetsComboBox.SelectedIndexChanged, TargetsComboBox.TextChanged, PriceTextBox.TextChanged, VoiceChBx.Click, FieldNUD.Click, StationNUD.Click, SoloDelayNUD.Click, DiscountExt_ChBx.Click
