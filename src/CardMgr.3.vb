@@ -675,6 +675,64 @@ Partial Public Class CardMgr
     End Sub
 
     ''' <summary>
+    ''' Sells the targets of the selected game: the customer sector, then the game sector with
+    ''' paid = NewBalance and the used targets kept. Both are read back onto the screen.
+    ''' </summary>
+    Private Sub LoadBtn_Click(sender As Object, e As EventArgs) Handles LoadBtn.Click
+        Dim ascii = System.Text.Encoding.ASCII
+        Dim phone As String = New String(PhoneMTB.Text.Where(AddressOf Char.IsDigit).ToArray())
+        Timer1.Enabled = False
+        Array.Clear(SectorRa, 0, LCS)
+        ascii.GetBytes(TagNameMTB.Text.PadRight(16), 0, 16, SectorRa, 0)
+        ascii.GetBytes(Format(Today, "MM/dd/yyyy"), 0, 10, SectorRa, &H10)
+        SectorRa(30) = GameMode
+        If MemberChBx.Checked Then SectorRa(31) = &H1
+        If YouthChBx.Checked Then SectorRa(31) = &H2
+        ascii.GetBytes(phone.PadRight(10), 0, 10, SectorRa, &H20)
+        logflag = True
+        WriteSector(CUST_SECTOR, 2)
+        logflag = False
+        If PN532_errflag Then Exit Sub
+        Array.Clear(SectorRa, 0, LCS)
+        SectorRa(0) = NewBalance And &HFF
+        SectorRa(1) = (NewBalance >> 8) And &HFF
+        Load_CtrlBits()
+        Array.Copy(BitConverter.GetBytes(UsedShots), 0, SectorRa, 32, 4)
+        MakeValueBlock((CUST_SECTOR + 1 + GameMode) * 4 + 2)
+        SellClearF = True
+        WriteSector(CUST_SECTOR + 1 + GameMode, 2)
+        TargetsComboBox.Text = "0"
+    End Sub
+
+    ''' <summary>
+    ''' Clears paid and used targets of the selected game; the log gets the charge of CalcCharge.
+    ''' </summary>
+    Private Sub ClearBtn_Click(sender As Object, e As EventArgs) Handles ClearBtn.Click
+        Timer1.Enabled = False
+        CalcCharge()
+        Array.Clear(SectorRa, 0, LCS)
+        Load_CtrlBits()
+        MakeValueBlock((CUST_SECTOR + 1 + GameMode) * 4 + 2)
+        SellClearF = False
+        WriteSector(CUST_SECTOR + 1 + GameMode, 2)
+    End Sub
+
+    Private Sub ClearAllBtn_Click(sender As Object, e As EventArgs) Handles ClearAllBtn.Click
+        Dim tempbyte As Byte
+        Timer1.Enabled = False
+        Array.Clear(SectorRa, 0, LCS)
+        clearallf = True
+        noread_flag = True
+        For tempbyte = CUST_SECTOR To CUST_SECTOR + GameComboBox.Items.Count
+            WriteSector(tempbyte, 2)
+            If PN532_errflag Then Exit For
+        Next
+        clearallf = False
+        noread_flag = False
+        NoTagPoll()
+    End Sub
+
+    ''' <summary>
     ''' After each written sector: a sale or a clear gets a line in the log (Used, Amount, UID,
     ''' Added, Date, Game, Name, Phone) and a sale a line in the Open Cards List (UID|Added|Date|
     ''' Game|Name|Phone). Clear All and Erase Card log nothing and take the card's lines out.

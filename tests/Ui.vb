@@ -166,6 +166,20 @@ Public Module Ui
         File.WriteAllLines(CardPath(uid), blocks)
     End Sub
 
+    ' Chooses the targets from the list, as the user does, and sells them.
+    Public Sub Sell(targets As Integer)
+        Choose(targets)
+        Main.LoadBtn.PerformClick()
+    End Sub
+
+    Public Sub Choose(targets As Integer)
+        Main.TargetsComboBox.SelectedIndex = Main.TargetsComboBox.Items.Cast(Of String)().ToList().FindIndex(Function(item) Val(item) = targets)
+    End Sub
+
+    Public Function LinesOf(file As String, uid As String) As String()
+        Return If(IO.File.Exists(file), IO.File.ReadAllLines(file), {}).Where(Function(line) line.Contains(uid)).ToArray()
+    End Function
+
     Public Function CardPath(uid As String) As String
         Return Path.Combine(Folder, uid & ".txt")
     End Function
