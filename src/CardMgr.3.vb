@@ -293,6 +293,29 @@ Partial Public Class CardMgr
         End If
     End Sub
 
+    ''' <summary>
+    ''' Opens the admin setup only for the admin name and password of the settings; what it
+    ''' changed is in force once it closes.
+    ''' </summary>
+    Private Sub SetupBtn_Click(sender As Object, e As EventArgs) Handles SetupBtn.Click
+        Dim name As String = InputBox("Admin name", "Settings")
+        PWOK = (InputBox("Password", "Settings") = My.Settings.AdminPassword) And (name = My.Settings.AdminName)
+        If Not PWOK Then
+            MsgBox("Wrong name or password!", MsgBoxStyle.Exclamation, "Settings")
+            Exit Sub
+        End If
+        SetupDialog.ShowDialog()
+        LoadSettings()
+    End Sub
+
+    Private Sub ViewLogBtn_Click(sender As Object, e As EventArgs) Handles ViewLogBtn.Click
+        LogForm.Show()
+    End Sub
+
+    Private Sub FindCust_Click(sender As Object, e As EventArgs) Handles FindCust.Click
+        Search.Show()
+    End Sub
+
     Private Sub NoTagPoll()
         PollBtn.Text = "Polling"
         maifare_in = False

@@ -1,0 +1,89 @@
+Public Class AdminTests
+    <Fact>
+    Public Sub SettingsOpensTheSetupOnlyForTheAdminNameAndPassword()
+        Run(Sub()
+                Expect(Enter("admin"), Enter("wrong"), Press("OK"))
+                Main.SetupBtn.PerformClick()
+                Assert.Equal({"Settings", "Settings", "Settings"}, Seen)
+                Assert.False(Main.PWOK)
+                Seen.Clear()
+                Expect(Enter("admin"), Enter("admin"), Press("Close"))
+                Main.SetupBtn.PerformClick()
+                Assert.Equal({"Settings", "Settings", "Admin Setup"}, Seen)
+                Assert.True(Main.PWOK)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SavedPriceAndMaxSellReachTheMainWindow()
+        Run(Sub()
+                Try
+                    Expect(Enter("admin"), Enter("admin"),
+                           Sub(dialog)
+                               Dim setup = DirectCast(dialog, FenviRel.SetupDialog)
+                               setup.SPriceMTB_1.Text = "0.55"
+                               setup.MaxSellComboBox.Text = "500"
+                               setup.SaveTarget_Button.PerformClick()
+                               setup.CloseBtn.PerformClick()
+                           End Sub,
+                           Press("Yes"))
+                    Main.SetupBtn.PerformClick()
+                    Assert.Equal("$0.55", Main.PriceTextBox.Text)
+                    Assert.Equal(500, Main.MaxSell)
+                Finally
+                    FenviRel.My.MySettings.Default.Reload()
+                    Main.MaxSell = FenviRel.My.MySettings.Default.MaxPerTag
+                    Main.LoadPrices()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ViewLogTotalsTheSalesOfTheChosenDates()
+        Run(Sub()
+                Dim mainLog = FenviRel.LogForm.fileNameWithPath
+                FenviRel.LogForm.fileNameWithPath = Path.Combine(Folder, "Totals.txt")
+                Try
+                    File.WriteAllText(FenviRel.LogForm.fileNameWithPath, "7" & vbTab & "2.80" & vbTab & "FFFFFFFF" & vbTab & "0" & vbTab & "01/02/2020" & vbTab & "5-Stand" & vbTab & "Old" & vbTab & "(555) 000-0000" & vbCrLf)
+                    Place("10A0F007")
+                    Sell(100)
+                    Sell(25)
+                    Main.ViewLogBtn.PerformClick()
+                    Dim log = FenviRel.My.MyProject.Forms.LogForm
+                    log.DateTimePicker1.Value = Date.Today
+                    log.DateTimePicker2.Value = Date.Today
+                    log.BtnRead.PerformClick()
+                    Dim lines = log.TextBox1.Lines
+                    Assert.Equal(4, lines.Length)
+                    Assert.All(lines.Take(2), Sub(line) Assert.Contains("10A0F007", line))
+                    Assert.Equal("     0" & vbTab & "  $50.00" & vbTab & vbTab & vbTab & "   125", lines(3))
+                    log.Close()
+                Finally
+                    FenviRel.LogForm.fileNameWithPath = mainLog
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SearchListFindsASoldCardByPartOfItsNameAndByItsUid()
+        Run(Sub()
+                Place("5EA4C008")
+                Main.TagNameMTB.Text = "Frank"
+                Sell(200)
+                Main.FindCust.PerformClick()
+                Dim search = FenviRel.My.MyProject.Forms.Search
+                search.RecentfileWithPath = Main.RecentfileWithPath
+                search.NameSearch.Text = "RAN"
+                search.FindCust.PerformClick()
+                Assert.StartsWith("5EA4C008|200|", search.FoundTextBox.Text)
+                search.UIDSerach.Text = "5ea4c0"
+                search.Button1.PerformClick()
+                Assert.Equal(search.FoundTextBox.Lines(0), LinesOf(Main.RecentfileWithPath, "5EA4C008").Single())
+                Expect(Press("OK"))
+                search.NameSearch.Text = "nobody"
+                search.FindCust.PerformClick()
+                Assert.Equal({"Name Not Found!"}, Seen)
+                search.Close()
+            End Sub)
+    End Sub
+End Class
