@@ -716,14 +716,7 @@ Partial Public Class CardMgr
         WriteSector(CUST_SECTOR, 2)
         logflag = False
         If PN532_errflag Then Exit Sub
-        Array.Clear(SectorRa, 0, LCS)
-        SectorRa(0) = NewBalance And &HFF
-        SectorRa(1) = (NewBalance >> 8) And &HFF
-        Load_CtrlBits()
-        Array.Copy(BitConverter.GetBytes(UsedShots), 0, SectorRa, 32, 4)
-        MakeValueBlock((CUST_SECTOR + 1 + GameMode) * 4 + 2)
-        SellClearF = True
-        WriteSector(CUST_SECTOR + 1 + GameMode, 2)
+        WriteGameSector(NewBalance, UsedShots, True)
         TargetsComboBox.Text = "0"
     End Sub
 
@@ -733,10 +726,21 @@ Partial Public Class CardMgr
     Private Sub ClearBtn_Click(sender As Object, e As EventArgs) Handles ClearBtn.Click
         Timer1.Enabled = False
         CalcCharge()
+        WriteGameSector(0, 0, False)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the selected game's sector: paid, the option bits and used as a value block; sale
+    ''' tells WriteLogLine a sale from a clear.
+    ''' </summary>
+    Private Sub WriteGameSector(paid As Integer, used As Integer, sale As Boolean)
         Array.Clear(SectorRa, 0, LCS)
+        SectorRa(0) = paid And &HFF
+        SectorRa(1) = (paid >> 8) And &HFF
         Load_CtrlBits()
+        Array.Copy(BitConverter.GetBytes(used), 0, SectorRa, 32, 4)
         MakeValueBlock((CUST_SECTOR + 1 + GameMode) * 4 + 2)
-        SellClearF = False
+        SellClearF = sale
         WriteSector(CUST_SECTOR + 1 + GameMode, 2)
     End Sub
 
