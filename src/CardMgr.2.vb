@@ -145,7 +145,7 @@ Partial Public Class CardMgr
         rsps_toflag = True
         Do
             ' Mono never raises DataReceived, so there Receiver is called here once bytes wait.
-            If OnMono AndAlso Not rx_flag AndAlso COMPort.BytesToRead > 0 Then Receiver(COMPort, Nothing)
+            If OnMono AndAlso Not rx_flag AndAlso COMPort.IsOpen AndAlso COMPort.BytesToRead > 0 Then Receiver(COMPort, Nothing)
             ' Clear Timeout flag when rx_flag shows us that we got something
             If rx_flag Then
                 ' rsps_toflag stays True when nothing arrives; PN532_cmd then sends nothing
@@ -163,6 +163,9 @@ Partial Public Class CardMgr
             ' Use shared Sub.
             close_port()
             Me.Close()
+            ' The port is closed now: no reply is checked, and the callers stop at the flag.
+            PN532_errflag = True
+            Exit Sub
         End If
         ' Only test for errors on 532 reponses, not not print responses
         If Not suppresserr Then PN532Valid()

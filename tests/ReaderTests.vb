@@ -72,4 +72,17 @@ Public Class ReaderTests
                 End Try
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub PollAfterDisconnectShowsTheClosedPortAndTimeoutAndClosesTheWindow()
+        Run(Sub()
+                Dim window = Main
+                window.disconnect_button.PerformClick()
+                Assert.Equal("Paused", window.PollBtn.Text)
+                Expect(Press("OK"), Press("OK"))
+                window.PollBtn.PerformClick()
+                Pump(Function() window.IsDisposed)
+                Assert.Equal({"FenviRel", "FenviRel"}, Seen)
+            End Sub)
+    End Sub
 End Class

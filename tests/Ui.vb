@@ -45,6 +45,7 @@ Public Module Ui
             Work.Add(Sub()
                          Try
                              If Reader Is Nothing Then Start()
+                             If Not Main.Visible Then ShowMain()
                              Seen.Clear()
                              Errors.Clear()
                              body()
@@ -77,8 +78,12 @@ Public Module Ui
         Watcher = New Windows.Forms.Timer With {.Interval = 100}
         AddHandler Watcher.Tick, AddressOf Answer
         Watcher.Start()
-        Main.RecentfileWithPath = Path.Combine(Folder, "RecentActive.txt")
         FenviRel.LogForm.fileNameWithPath = Path.Combine(Folder, "Logfile.txt")
+    End Sub
+
+    ' Shows the main window, anew after it closed, and connects to the stand-in.
+    Private Sub ShowMain()
+        Main.RecentfileWithPath = Path.Combine(Folder, "RecentActive.txt")
         Main.Show()
         Pump(Function() Main.select_port_box.Items.Contains(Port))
         Main.select_port_box.SelectedItem = Port
