@@ -86,4 +86,28 @@ Public Class AdminTests
                 search.Close()
             End Sub)
     End Sub
+
+    ' The user.config files that the settings of this process are saved to.
+    Private Shared Function UserConfigs() As String()
+        Dim program = Path.GetFileName(Reflection.Assembly.GetEntryAssembly().Location) & "_"
+        Return Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).Where(Function(file) file.Contains(program)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub SavedSettingsReadBackWithTheirDefaultsAndChanges()
+        Dim settings = FenviRel.My.MySettings.Default
+        Array.ForEach(UserConfigs(), AddressOf File.Delete)
+        settings.Reload()
+        Try
+            settings.TargetPrice_2 = 0.5
+            settings.Save()
+            settings.Reload()
+            Assert.Equal("admin", settings.AdminName)
+            Assert.Equal(0.4, settings.TargetPrice_1)
+            Assert.Equal(0.5, settings.TargetPrice_2)
+        Finally
+            Array.ForEach(UserConfigs(), AddressOf File.Delete)
+            settings.Reload()
+        End Try
+    End Sub
 End Class
