@@ -87,6 +87,32 @@ Public Class AdminTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub BeforeAnySaleSearchFindsNoNameAndViewLogTotalsNothing()
+        Run(Sub()
+                Dim beside = Path.GetDirectoryName(GetType(FenviRel.CardMgr).Assembly.Location)
+                Dim mainLog = FenviRel.LogForm.fileNameWithPath
+                FenviRel.LogForm.fileNameWithPath = Path.Combine(beside, "Logfile.txt")
+                Try
+                    Main.FindCust.PerformClick()
+                    Dim search = FenviRel.My.MyProject.Forms.Search
+                    search.RecentfileWithPath = Path.Combine(beside, "RecentActive.txt")
+                    Expect(Press("OK"))
+                    search.NameSearch.Text = "Frank"
+                    search.FindCust.PerformClick()
+                    Assert.Equal({"Name Not Found!"}, Seen)
+                    search.Close()
+                    Main.ViewLogBtn.PerformClick()
+                    Dim log = FenviRel.My.MyProject.Forms.LogForm
+                    log.BtnRead.PerformClick()
+                    Assert.Equal("     0" & vbTab & "   $0.00" & vbTab & vbTab & vbTab & "     0", log.TextBox1.Lines.Last())
+                    log.Close()
+                Finally
+                    FenviRel.LogForm.fileNameWithPath = mainLog
+                End Try
+            End Sub)
+    End Sub
+
     ' The user.config files that the settings of this process are saved to.
     Private Shared Function UserConfigs() As String()
         Dim program = Path.GetFileName(Reflection.Assembly.GetEntryAssembly().Location) & "_"
