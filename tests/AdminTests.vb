@@ -38,6 +38,17 @@ Public Class AdminTests
             End Sub)
     End Sub
 
+    ' View Log's lines for today, as Show Log gives them when opened from the main window.
+    Private Shared Function TodaysLog() As String()
+        Main.ViewLogBtn.PerformClick()
+        Dim log = FenviRel.My.MyProject.Forms.LogForm
+        log.DateTimePicker1.Value = Date.Today
+        log.DateTimePicker2.Value = Date.Today
+        log.BtnRead.PerformClick()
+        TodaysLog = log.TextBox1.Lines
+        log.Close()
+    End Function
+
     <Fact>
     Public Sub ViewLogTotalsTheSalesOfTheChosenDates()
         Run(Sub()
@@ -48,16 +59,10 @@ Public Class AdminTests
                     Place("10A0F007")
                     Sell(100)
                     Sell(25)
-                    Main.ViewLogBtn.PerformClick()
-                    Dim log = FenviRel.My.MyProject.Forms.LogForm
-                    log.DateTimePicker1.Value = Date.Today
-                    log.DateTimePicker2.Value = Date.Today
-                    log.BtnRead.PerformClick()
-                    Dim lines = log.TextBox1.Lines
+                    Dim lines = TodaysLog()
                     Assert.Equal(4, lines.Length)
                     Assert.All(lines.Take(2), Sub(line) Assert.Contains("10A0F007", line))
                     Assert.Equal("     0" & vbTab & "  $50.00" & vbTab & vbTab & vbTab & "   125", lines(3))
-                    log.Close()
                 Finally
                     FenviRel.LogForm.fileNameWithPath = mainLog
                 End Try
@@ -102,11 +107,7 @@ Public Class AdminTests
                     search.FindCust.PerformClick()
                     Assert.Equal({"Name Not Found!"}, Seen)
                     search.Close()
-                    Main.ViewLogBtn.PerformClick()
-                    Dim log = FenviRel.My.MyProject.Forms.LogForm
-                    log.BtnRead.PerformClick()
-                    Assert.Equal("     0" & vbTab & "   $0.00" & vbTab & vbTab & vbTab & "     0", log.TextBox1.Lines.Last())
-                    log.Close()
+                    Assert.Equal("     0" & vbTab & "   $0.00" & vbTab & vbTab & vbTab & "     0", TodaysLog().Last())
                 Finally
                     FenviRel.LogForm.fileNameWithPath = mainLog
                 End Try
