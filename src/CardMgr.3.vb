@@ -299,7 +299,7 @@ Partial Public Class CardMgr
     ''' </summary>
     Private Sub SetupBtn_Click(sender As Object, e As EventArgs) Handles SetupBtn.Click
         Dim name As String = InputBox("Admin name", "Settings")
-        PWOK = (InputBox("Password", "Settings") = My.Settings.AdminPassword) And (name = My.Settings.AdminName)
+        PWOK = SetupDialog.PasswordMatches(InputBox("Password", "Settings")) And (name = My.Settings.AdminName)
         If Not PWOK Then
             MsgBox("Wrong name or password!", MsgBoxStyle.Exclamation, "Settings")
             Exit Sub

@@ -129,6 +129,7 @@ Partial Class SetupDialog
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(120, 22)
         Me.TextBox2.TabIndex = 1
+        Me.TextBox2.UseSystemPasswordChar = True
         Me.ToolTip1.SetToolTip(Me.TextBox2, "Type a new Password")
         '
         'TextBox1

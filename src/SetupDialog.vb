@@ -99,12 +99,32 @@ Public Class SetupDialog
         If response = MsgBoxResult.Ok Then
             Dim passwordSettings = My.Settings
             passwordSettings.AdminName = TextBox1.Text
-            passwordSettings.AdminPassword = TextBox2.Text
+            ' The box holds the stored password until one is typed in it.
+            If TextBox2.Text <> passwordSettings.AdminPassword Then passwordSettings.AdminPassword = HashPassword(TextBox2.Text)
             passwordSettings = Nothing
             SavePassword_Button.Enabled = False
         End If
 
     End Sub
+
+    ' A saved password is kept as "PBKDF2:" & salt & ":" & hash, both base 64, never as typed; a new
+    ' salt is drawn unless the stored one is given.
+    Public Shared Function HashPassword(password As String, Optional salt() As Byte = Nothing) As String
+        If salt Is Nothing Then
+            ReDim salt(15)
+            Security.Cryptography.RandomNumberGenerator.Create().GetBytes(salt)
+        End If
+        Using kdf As New Security.Cryptography.Rfc2898DeriveBytes(password, salt, 10000)
+            Return "PBKDF2:" & Convert.ToBase64String(salt) & ":" & Convert.ToBase64String(kdf.GetBytes(32))
+        End Using
+    End Function
+
+    ' The default password, or one kept before passwords were hashed, is compared as it stands.
+    Public Shared Function PasswordMatches(password As String) As Boolean
+        Dim stored As String = My.Settings.AdminPassword
+        If Not stored.StartsWith("PBKDF2:") Then Return password = stored
+        Return HashPassword(password, Convert.FromBase64String(stored.Split(":"c)(1))) = stored
+    End Function
 
     Private Sub ClearRecent(sender As System.Object, e As System.EventArgs) Handles ClrRecentBtn.Click
 

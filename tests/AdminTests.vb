@@ -11,12 +11,33 @@ Public Class AdminTests
                 Main.SetupBtn.PerformClick()
                 Assert.Equal({"Settings", "Settings", "Admin Setup"}, Seen)
                 Assert.True(Main.PWOK)
+                ' A new password is masked in the setup and kept only as a hash, which the next login checks.
+                Dim masked As Boolean
+                Try
+                    Expect(Enter("admin"), Enter("admin"),
+                           Sub(dialog)
+                               Dim setup = DirectCast(dialog, FenviRel.SetupDialog)
+                               masked = setup.TextBox2.UseSystemPasswordChar
+                               setup.TextBox2.Text = "Trap2026"
+                               setup.SavePassword_Button.PerformClick()
+                               setup.CloseBtn.PerformClick()
+                           End Sub,
+                           Press("OK"), Enter("admin"), Enter("Trap2026"), Press("Close"))
+                    Main.SetupBtn.PerformClick()
+                    Assert.True(masked)
+                    Assert.DoesNotContain("Trap2026", FenviRel.My.MySettings.Default.AdminPassword)
+                    Main.SetupBtn.PerformClick()
+                    Assert.True(Main.PWOK)
+                Finally
+                    FenviRel.My.MySettings.Default.Reload()
+                End Try
             End Sub)
     End Sub
 
     <Fact>
     Public Sub SavedPriceAndMaxSellReachTheMainWindow()
         Run(Sub()
+                Dim masked As Boolean
                 Try
                     Expect(Enter("admin"), Enter("admin"),
                            Sub(dialog)
