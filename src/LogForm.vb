@@ -12,7 +12,8 @@ Public Class LogForm
         LogAmt = 0
         TrTotal = 0
         TextBox1.Clear()
-        Using sr As StreamReader = File.OpenText(fileNameWithPath)
+        ' A log not written yet reads as an empty one.
+        Using sr As New StreamReader(If(File.Exists(fileNameWithPath), File.OpenRead(fileNameWithPath), Stream.Null))
             Do
                 line = sr.ReadLine
                 If line Is Nothing Then Exit Do

@@ -12,8 +12,8 @@ Public Class Search
         Dim FoundLine As String = ""
         ' Only trailing spaces are trimmed, so leading spaces must also appear in the log text.
         Dim SearchFor As String = RTrim(LCase(NameSearch.Text))
-        ' The log is reread on every search; a missing file throws here.
-        Using objReader2 As System.IO.StreamReader = System.IO.File.OpenText(RecentfileWithPath)
+        ' The log is reread on every search; a missing file reads as an empty one.
+        Using objReader2 As New StreamReader(If(File.Exists(RecentfileWithPath), File.OpenRead(RecentfileWithPath), Stream.Null))
             Do
                 FoundLine = objReader2.ReadLine
                 If FoundLine Is Nothing Then
@@ -45,7 +45,7 @@ Public Class Search
     Private Sub FindbyUID()
         Dim FoundLine As String = ""
         Dim SearchFor As String = RTrim(LCase(UIDSerach.Text))
-        Using objReader2 As System.IO.StreamReader = System.IO.File.OpenText(RecentfileWithPath)
+        Using objReader2 As New StreamReader(If(File.Exists(RecentfileWithPath), File.OpenRead(RecentfileWithPath), Stream.Null))
             Do
                 FoundLine = objReader2.ReadLine
                 If FoundLine Is Nothing Then

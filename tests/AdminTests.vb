@@ -116,19 +116,25 @@ Public Class AdminTests
     <Fact>
     Public Sub BeforeAnySaleSearchFindsNoNameAndViewLogTotalsNothing()
         Run(Sub()
-                Dim beside = Path.GetDirectoryName(GetType(FenviRel.CardMgr).Assembly.Location)
                 Dim mainLog = FenviRel.LogForm.fileNameWithPath
-                FenviRel.LogForm.fileNameWithPath = Path.Combine(beside, "Logfile.txt")
+                ' The empty files the build puts beside FenviRel.exe, then a folder where neither file is.
+                Dim missing = Directory.CreateDirectory(Path.Combine(Folder, "missing")).FullName
                 Try
-                    Main.FindCust.PerformClick()
-                    Dim search = FenviRel.My.MyProject.Forms.Search
-                    search.RecentfileWithPath = Path.Combine(beside, "RecentActive.txt")
-                    Expect(Press("OK"))
-                    search.NameSearch.Text = "Frank"
-                    search.FindCust.PerformClick()
-                    Assert.Equal({"Name Not Found!"}, Seen)
-                    search.Close()
-                    Assert.Equal("     0" & vbTab & "   $0.00" & vbTab & vbTab & vbTab & "     0", TodaysLog().Last())
+                    For Each beside In {Path.GetDirectoryName(GetType(FenviRel.CardMgr).Assembly.Location), missing}
+                        Seen.Clear()
+                        FenviRel.LogForm.fileNameWithPath = Path.Combine(beside, "Logfile.txt")
+                        Main.FindCust.PerformClick()
+                        Dim search = FenviRel.My.MyProject.Forms.Search
+                        search.RecentfileWithPath = Path.Combine(beside, "RecentActive.txt")
+                        Expect(Press("OK"), Press("OK"))
+                        search.NameSearch.Text = "Frank"
+                        search.FindCust.PerformClick()
+                        search.UIDSerach.Text = "5ea4"
+                        search.Button1.PerformClick()
+                        Assert.Equal({"Name Not Found!", "Card Not Found!"}, Seen)
+                        search.Close()
+                        Assert.Equal("     0" & vbTab & "   $0.00" & vbTab & vbTab & vbTab & "     0", TodaysLog().Last())
+                    Next
                 Finally
                     FenviRel.LogForm.fileNameWithPath = mainLog
                 End Try
