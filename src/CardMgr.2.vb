@@ -32,9 +32,10 @@ Partial Public Class CardMgr
                 NumArray(n) = HexText2Byte(Asc(RXArray(k - 1)), Asc(RXArray(k)))
                 n = n + 1
             End If
-            ' Each DataReceived call starts again at index 0, so a reply must be complete in the
-            ' buffer by the time this loop drains it.
+            ' Each DataReceived call starts again at index 0, so a reply that comes in more than
+            ' one piece is waited for here: the loop ends only when 20 ms pass with no more bytes.
             k = k + 1
+            If COMPort.BytesToRead = 0 Then Thread.Sleep(20)
         Loop While (Not COMPort.BytesToRead = 0)
         ' Set the response length
         msglen = CByte(n)

@@ -16,12 +16,13 @@ Lines typed on stdin while it runs:
   remove                 take the card off
   add <UID> <block> <n>  add n to a value block of that card's file, as the range's trap
                          machines add used targets (a game's value block is 4 * sector + 2)
+  split <ms>             send each answer in two pieces, ms milliseconds apart (0: whole)
   quit
 
   python3 stubs/reader.py [--link /dev/ttyUSB<n>] [--cards DIR] [-- command ...]
   python3 stubs/reader.py --lib
 """
-import argparse, os, selectors, signal, subprocess, sys, tty
+import argparse, os, selectors, signal, subprocess, sys, time, tty
 
 HERE = os.path.dirname(os.path.abspath(__file__))
 TRAILER = "FFFFFFFFFFFF" + "FF078069" + "FFFFFFFFFFFF"
@@ -57,7 +58,7 @@ class Card:
 
 class Reader:
     def __init__(self, cards):
-        self.cards, self.card = cards, None
+        self.cards, self.card, self.split = cards, None, 0
 
     @staticmethod
     def length(text):
@@ -118,9 +119,12 @@ class Reader:
             blocks[block] = (raw + inverse + raw + bytes([block, block ^ 0xFF, block, block ^ 0xFF])).hex().upper()
             card.save(blocks)
             return "card %s block %d value %d" % (card.uid, block, value)
+        if words[:1] == ["split"] and len(words) == 2 and words[1].isdigit():
+            self.split = int(words[1])
+            return "answers in two pieces %d ms apart" % self.split if self.split else "answers whole"
         if words == ["quit"]:
             raise SystemExit(0)
-        return "? place <UID> | remove | add <UID> <block> <n> | quit"
+        return "? place <UID> | remove | add <UID> <block> <n> | split <ms> | quit"
 
 
 def main():
@@ -152,7 +156,7 @@ def main():
         while child is None or child.poll() is None:
             for key, _ in events.select(0.2):
                 if key.data == "stdin":
-                    line = sys.stdin.readline()
+                    line = sys.stdin.buffer.raw.readline().decode("ascii", "replace")  # unbuffered: the next line stays for select
                     if not line:
                         events.unregister(sys.stdin)
                         if child is None:
@@ -163,7 +167,12 @@ def main():
                 buffer += os.read(master, 256).decode("ascii", "replace").upper()
                 while len(buffer) >= 4 and len(buffer) >= reader.length(buffer):
                     size = reader.length(buffer)
-                    os.write(master, reader.answer(buffer[:size]).encode("ascii"))
+                    answer = reader.answer(buffer[:size]).encode("ascii")
+                    if reader.split:
+                        os.write(master, answer[:len(answer) // 2])
+                        time.sleep(reader.split / 1000)
+                        answer = answer[len(answer) // 2:]
+                    os.write(master, answer)
                     buffer = buffer[size:]
     finally:
         os.unlink(link)

@@ -23,6 +23,17 @@ Public Class ReaderTests
                 Assert.Equal({"Skeet-Trap", "80", "90", "0"}, Row(2))
                 Assert.Equal("Skeet-Trap", Main.GameComboBox.Text)
                 Assert.Equal(FormatCurrency(FenviRel.My.MySettings.Default.MemberPrice_3, 2), Main.PriceTextBox.Text)
+                ' The same card, with each answer of the reader coming in two pieces.
+                Remove()
+                Split(5)
+                Try
+                    Place("0A1B2C3D")
+                    Assert.Equal("Bob", Main.TagNameMTB.Text.Trim())
+                    Assert.Equal({"SportingClays", "300", "120", "180"}, Row(0))
+                    Assert.Equal({"Skeet-Trap", "80", "90", "0"}, Row(2))
+                Finally
+                    Split(0)
+                End Try
             End Sub)
     End Sub
 

@@ -154,6 +154,12 @@ Public Module Ui
         Pump(Function() Main.CardGroupBx.Text = "Card UID: " & uid)
     End Sub
 
+    ' Has the stand-in send each answer in two pieces, ms apart, as a serial line may; 0 sends it whole.
+    Public Sub Split(ms As Integer)
+        Reader.StandardInput.WriteLine("split " & ms)
+        Reader.StandardInput.Flush()
+    End Sub
+
     Public Sub Remove()
         Reader.StandardInput.WriteLine("remove")
         Reader.StandardInput.Flush()
