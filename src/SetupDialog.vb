@@ -65,7 +65,7 @@ Public Class SetupDialog
 
             targetSettings.MaxPerTag = MaxSellComboBox.Text
             targetSettings.UniPrice = UniChbx.Checked
-            targetSettings.ShowTargets = ShowTargetBox.Text
+            targetSettings.ShowTargets = Val(ShowTargetBox.Text)
             targetSettings.AllowFree = AllowFreeChkbox.Checked
             targetSettings = Nothing
             SaveTarget_Button.Enabled = False
@@ -190,7 +190,7 @@ Public Class SetupDialog
         Dim response = MsgBox("Do you want to erase the entire log file?" & vbCrLf & "You should export the log before erasing!" & vbCrLf & "if you click Yes, a copy of the log will be saved to 'C:\EZPull\Logs\'", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "Erase Log File!")
         If response = MsgBoxResult.Yes Then
             ' user chose Yes.
-            Dim currentdate = Format(Now(), "MMddyy") & "-" & Format(Now(), "ss")
+            Dim currentdate = Format(Now(), "MMddyy") & "-" & Format(Now(), "HHmmss")
 
             'Create a copy of the log to "old_log_' + currentdate + '.txt
             Dim OldLogFile As String = "old_log_" & currentdate & ".txt"
@@ -241,7 +241,7 @@ Public Class SetupDialog
                 ShowTargetBox.Text = "0"
                 Exit Sub
             End If
-        Else
+        ElseIf ShowTargetBox.Text <> "" Then ' left empty while a new number is typed; saved as 0
             MsgBox("Value must be a number between 0 to 99", MsgBoxStyle.Exclamation)
             ShowTargetBox.Text = "0"
             Exit Sub
