@@ -12,7 +12,7 @@ Public Class AdminTests
                 Assert.Equal({"Settings", "Settings", "Admin Setup"}, Seen)
                 Assert.True(Main.PWOK)
                 ' A new password is masked in the setup and kept only as a hash, which the next login checks.
-                Dim masked As Boolean
+                Dim masked = False
                 Try
                     Expect(Enter("admin"), Enter("admin"),
                            Sub(dialog)
@@ -37,7 +37,7 @@ Public Class AdminTests
     <Fact>
     Public Sub SavedPriceAndMaxSellReachTheMainWindow()
         Run(Sub()
-                Dim masked As Boolean
+                Dim masked = False
                 Try
                     Expect(Enter("admin"), Enter("admin"),
                            Sub(dialog)
