@@ -37,7 +37,6 @@ Public Class AdminTests
     <Fact>
     Public Sub SavedPriceAndMaxSellReachTheMainWindow()
         Run(Sub()
-                Dim masked = False
                 Try
                     Expect(Enter("admin"), Enter("admin"),
                            Sub(dialog)
