@@ -148,21 +148,24 @@ Public Module Ui
         GetType(Control).GetMethod(handlerName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {args})
     End Sub
 
-    Public Sub Place(uid As String)
-        Reader.StandardInput.WriteLine("place " & uid)
+    ' Types a line into the stand-in's terminal.
+    Private Sub Tell(command As String)
+        Reader.StandardInput.WriteLine(command)
         Reader.StandardInput.Flush()
+    End Sub
+
+    Public Sub Place(uid As String)
+        Tell("place " & uid)
         Pump(Function() Main.CardGroupBx.Text = "Card UID: " & uid)
     End Sub
 
     ' Has the stand-in send each answer in two pieces, ms apart, as a serial line may; 0 sends it whole.
     Public Sub Split(ms As Integer)
-        Reader.StandardInput.WriteLine("split " & ms)
-        Reader.StandardInput.Flush()
+        Tell("split " & ms)
     End Sub
 
     Public Sub Remove()
-        Reader.StandardInput.WriteLine("remove")
-        Reader.StandardInput.Flush()
+        Tell("remove")
         Pump(Function() Main.CardGroupBx.Text = "Place Card")
     End Sub
 
