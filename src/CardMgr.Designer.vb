@@ -147,7 +147,7 @@ Partial Class CardMgr
         Me.select_port_box.Location = New System.Drawing.Point(110, 23)
         Me.select_port_box.MaxDropDownItems = 10
         Me.select_port_box.Name = "select_port_box"
-        Me.select_port_box.Size = New System.Drawing.Size(INLISTPASSIVETARGET, 24)
+        Me.select_port_box.Size = New System.Drawing.Size(74, 24)
         Me.select_port_box.TabIndex = 32
         Me.ToolTip1.SetToolTip(Me.select_port_box, "Select a COM port")
         '
@@ -204,7 +204,7 @@ Partial Class CardMgr
         Me.UID_TextBox.Name = "UID_TextBox"
         Me.UID_TextBox.ReadOnly = True
         Me.UID_TextBox.Size = New System.Drawing.Size(88, 20)
-        Me.UID_TextBox.TabIndex = LCS
+        Me.UID_TextBox.TabIndex = 48
         Me.UID_TextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.ToolTip1.SetToolTip(Me.UID_TextBox, "The Tag's Unique I.D")
         '
@@ -220,8 +220,8 @@ Partial Class CardMgr
         Me.TargetsComboBox.MaxDropDownItems = 6
         Me.TargetsComboBox.Name = "TargetsComboBox"
         Me.TargetsComboBox.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.TargetsComboBox.Size = New System.Drawing.Size(INLISTPASSIVETARGET, 28)
-        Me.TargetsComboBox.TabIndex = RFCONFIGURATION
+        Me.TargetsComboBox.Size = New System.Drawing.Size(74, 28)
+        Me.TargetsComboBox.TabIndex = 50
         Me.ToolTip1.SetToolTip(Me.TargetsComboBox, "The number of targets to add")
         '
         'TargetsLab
@@ -446,7 +446,7 @@ Partial Class CardMgr
         Me.TitleBroken.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TitleBroken.ForeColor = System.Drawing.SystemColors.GrayText
         Me.TitleBroken.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.TitleBroken.Location = New System.Drawing.Point(LCS, 42)
+        Me.TitleBroken.Location = New System.Drawing.Point(48, 42)
         Me.TitleBroken.Name = "TitleBroken"
         Me.TitleBroken.Size = New System.Drawing.Size(41, 13)
         Me.TitleBroken.TabIndex = 102
@@ -516,7 +516,7 @@ Partial Class CardMgr
         'BalValTextBox
         '
         Me.BalValTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BalValTextBox.Location = New System.Drawing.Point(194, TIMEOUT)
+        Me.BalValTextBox.Location = New System.Drawing.Point(194, 128)
         Me.BalValTextBox.Name = "BalValTextBox"
         Me.BalValTextBox.ReadOnly = True
         Me.BalValTextBox.Size = New System.Drawing.Size(64, 26)
@@ -593,7 +593,7 @@ Partial Class CardMgr
         '
         Me.FieldNUD.Enabled = False
         Me.FieldNUD.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FieldNUD.Location = New System.Drawing.Point(88, DCS)
+        Me.FieldNUD.Location = New System.Drawing.Point(88, 49)
         Me.FieldNUD.Maximum = New Decimal(New Integer() {14, 0, 0, 0})
         Me.FieldNUD.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.FieldNUD.Name = "FieldNUD"
@@ -610,7 +610,7 @@ Partial Class CardMgr
         Me.StationNUD.BackColor = System.Drawing.SystemColors.Control
         Me.StationNUD.Enabled = False
         Me.StationNUD.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.StationNUD.Location = New System.Drawing.Point(193, DCS)
+        Me.StationNUD.Location = New System.Drawing.Point(193, 49)
         Me.StationNUD.Maximum = New Decimal(New Integer() {15, 0, 0, 0})
         Me.StationNUD.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.StationNUD.Name = "StationNUD"
@@ -745,7 +745,7 @@ Partial Class CardMgr
         Me.TagNameMTB.BackColor = System.Drawing.SystemColors.Window
         Me.TagNameMTB.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TagNameMTB.HidePromptOnLeave = True
-        Me.TagNameMTB.Location = New System.Drawing.Point(STNTHAX, 21)
+        Me.TagNameMTB.Location = New System.Drawing.Point(63, 21)
         Me.TagNameMTB.Mask = "aaaaaaaaaaaaaaaa"
         Me.TagNameMTB.Name = "TagNameMTB"
         Me.TagNameMTB.PromptChar = Global.Microsoft.VisualBasic.ChrW(32)
@@ -886,7 +886,7 @@ Partial Class CardMgr
         'PhoneMTB
         '
         Me.PhoneMTB.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PhoneMTB.Location = New System.Drawing.Point(STNTHAX, 58)
+        Me.PhoneMTB.Location = New System.Drawing.Point(63, 58)
         Me.PhoneMTB.Mask = "(999) 000-0000"
         Me.PhoneMTB.Name = "PhoneMTB"
         Me.PhoneMTB.Size = New System.Drawing.Size(125, 26)
@@ -986,7 +986,7 @@ Partial Class CardMgr
         Me.TextBox1.Location = New System.Drawing.Point(9, 14)
         Me.TextBox1.Multiline = True
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(287, STNTHAX)
+        Me.TextBox1.Size = New System.Drawing.Size(287, 63)
         Me.TextBox1.TabIndex = 113
         '
         'PollDebugButton
@@ -1010,7 +1010,7 @@ Partial Class CardMgr
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(626, RFCONFIGURATION)
+        Me.Label6.Location = New System.Drawing.Point(626, 50)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(30, 13)
         Me.Label6.TabIndex = 111
@@ -1019,7 +1019,7 @@ Partial Class CardMgr
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(715, STNTHAX)
+        Me.Label13.Location = New System.Drawing.Point(715, 63)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(25, 13)
         Me.Label13.TabIndex = 110
@@ -1032,7 +1032,7 @@ Partial Class CardMgr
         Me.ComboBox1.Items.AddRange(New Object() {"i - Initiator", "m -Mifare", "o - Other"})
         Me.ComboBox1.Location = New System.Drawing.Point(362, 60)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(INLISTPASSIVETARGET, 21)
+        Me.ComboBox1.Size = New System.Drawing.Size(74, 21)
         Me.ComboBox1.TabIndex = 101
         '
         'ComboBox5
@@ -1042,7 +1042,7 @@ Partial Class CardMgr
         Me.ComboBox5.Items.AddRange(New Object() {"0", "1"})
         Me.ComboBox5.Location = New System.Drawing.Point(746, 60)
         Me.ComboBox5.Name = "ComboBox5"
-        Me.ComboBox5.Size = New System.Drawing.Size(DCS, 21)
+        Me.ComboBox5.Size = New System.Drawing.Size(49, 21)
         Me.ComboBox5.TabIndex = 109
         '
         'ComboBox2
@@ -1058,7 +1058,7 @@ Partial Class CardMgr
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(626, STNTHAX)
+        Me.Label14.Location = New System.Drawing.Point(626, 63)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(34, 13)
         Me.Label14.TabIndex = 108
@@ -1071,7 +1071,7 @@ Partial Class CardMgr
         Me.ComboBox4.Items.AddRange(New Object() {"0", "1", "2", "3"})
         Me.ComboBox4.Location = New System.Drawing.Point(660, 60)
         Me.ComboBox4.Name = "ComboBox4"
-        Me.ComboBox4.Size = New System.Drawing.Size(DCS, 21)
+        Me.ComboBox4.Size = New System.Drawing.Size(49, 21)
         Me.ComboBox4.TabIndex = 107
         '
         'ComboBox3
@@ -1081,13 +1081,13 @@ Partial Class CardMgr
         Me.ComboBox3.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15"})
         Me.ComboBox3.Location = New System.Drawing.Point(571, 60)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(DCS, 21)
+        Me.ComboBox3.Size = New System.Drawing.Size(49, 21)
         Me.ComboBox3.TabIndex = 103
         '
         'Label15
         '
         Me.Label15.AutoSize = True
-        Me.Label15.Location = New System.Drawing.Point(535, STNTHAX)
+        Me.Label15.Location = New System.Drawing.Point(535, 63)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(38, 13)
         Me.Label15.TabIndex = 106
@@ -1179,7 +1179,7 @@ Partial Class CardMgr
         Me.Label9.ForeColor = System.Drawing.SystemColors.GrayText
         Me.Label9.Location = New System.Drawing.Point(123, 14)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(DCS, 16)
+        Me.Label9.Size = New System.Drawing.Size(49, 16)
         Me.Label9.TabIndex = 100
         Me.Label9.Text = "Added"
         '
