@@ -182,7 +182,7 @@ Partial Public Class CardMgr
         Dim origFreeText, OldStatus, oldUseShots As String
         maifare_in = True
         ' 400 ms ticks while a card is present; NoTagPoll sets 200 ms.
-        Timer1.Interval = 400
+        Timer1.Interval = T1_LONG_INTERVAL
         Array.Clear(pinbytes, 0, 7) 'join 4 consective bytes from the sector data which are numbers 2-5
 
         UID = ""
@@ -205,7 +205,7 @@ Partial Public Class CardMgr
         LED1.BackColor = Color.Yellow
         Timer1.Enabled = False
 
-        ReadSector(1)
+        ReadSector(CUST_SECTOR)
         If Not PN532_errflag Then
 
             ' Held in a Byte, so the list needs 1 to 256 items; an empty list gives -1 and the
@@ -360,7 +360,7 @@ Partial Public Class CardMgr
         FreeLable.Visible = False
         EnDis = False
         EnDisFields()
-        Timer1.Interval = 200
+        Timer1.Interval = T1_SHORT_INTERVAL
         Timer1.Enabled = True
         GameComboBox.Select()
 

@@ -64,21 +64,21 @@ Partial Public Class CardMgr
         part1 = NumArray(1)
         part2 = NumArray(2)
         ' Translate most likely Error
-        If part1 = &H40 Then   'InDataExhange error  
+        If part1 = INDATAEXCHANGE Then   'InDataExhange error  
             strout = "Card Data Exchange "
         ElseIf part1 = INLISTPASSIVETARGET Then  ' Inlistpassivtarget error
             strout = "Card Not Maifare "
-        ElseIf part1 = &H14 OrElse part1 = RFCONFIGURATION OrElse part1 = &H8 Then
+        ElseIf part1 = SAMCONFIGURATION OrElse part1 = RFCONFIGURATION OrElse part1 = WRITEREGISTER Then
             strout = "Initialization "
         Else
             strout = "Unknown "
         End If
         ' Translate most likely Error
-        If part2 = &H14 Then  ' authenticate erro
+        If part2 = AUTHENTICATION Then  ' authenticate erro
             strout = strout & "Authentication"
         ElseIf part2 = TIMEOUT Then ' timeout error
             strout = strout & "Timeout"
-        ElseIf part2 = &H40 Then ' no response error
+        ElseIf part2 = NOACK Then ' no response error
             strout = strout & "No Response"
         Else
             strout = strout & ""
@@ -100,7 +100,7 @@ Partial Public Class CardMgr
         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Hand)
         pterrstr = "" ' Error String for Pterror
         'Does the header OK?
-        If NumArray(0) = &H23 Then
+        If NumArray(0) = ERR_HDR Then
             'Determine error string, if a PN532 IC error
             pterrstr = Error2Str()
         Else
@@ -117,7 +117,7 @@ Partial Public Class CardMgr
         ' thrown away too; clearing NumArray stops the error frame from passing as a later reply.
         COMPort.DiscardInBuffer()
         Array.Clear(NumArray, 0, NumArray.Length)
-        Timer1.Interval = 200
+        Timer1.Interval = T1_SHORT_INTERVAL
     End Sub
 
     ' Routine to validate PN532 response
@@ -125,7 +125,7 @@ Partial Public Class CardMgr
         ' Set Error flag
         PN532_errflag = True
         ' Check for response Header
-        If NumArray(0) = &H4B Then
+        If NumArray(0) = OK_MSG Then
             ' Only a reply starting with &H4B clears the flag; any other first byte, including a
             ' zeroed buffer, goes to the error handler.
             PN532_errflag = False
@@ -253,14 +253,14 @@ Partial Public Class CardMgr
         msglen = 2
         ' Special cases, finish filling the array
         ' and record the number of bytes to be sent
-        If NumArray(0) = &H6D Then
+        If NumArray(0) = CMD_MIFAR Then
             ' Fill in block number
             NumArray(2) = BlockAdd
             ' Fill in 00 for passive target
             NumArray(3) = 0
             msglen = 4
             ' Write to sector
-            If NumArray(1) = &H2 Then
+            If NumArray(1) = BLK_WRIT Then
                 ' First Block
                 For idx = 0 To 15
                     ' Write frame is group, index, block number, 0, then 16 data bytes from
@@ -326,8 +326,8 @@ Partial Public Class CardMgr
     ' Power Saving mode
     Private Sub PN532_Off()
         ' Group/Index for PowerSaving
-        cmd_group = &H6F
-        cmd_index = &H2
+        cmd_group = CMD_OTHER
+        cmd_index = PN532_PWRDN
         ' Single command
         PN532_cmd()
     End Sub
@@ -338,17 +338,17 @@ Partial Public Class CardMgr
         'In <00 00 FF 02 FE>
         ' Look for response
         suppresserr = True
-        cmd_group = &H6F
-        cmd_index = &H0
+        cmd_group = CMD_OTHER
+        cmd_index = PN532_PWRUP
         PN532_cmd()
         ' Test received msg
         If Not rsps_toflag Then
             ' Looking for first response
             suppresserr = False
             ' Run it again to make suppresserr = False
-            cmd_group = &H6F
+            cmd_group = CMD_OTHER
             ' The second command runs only if the first got a reply, and with error display on.
-            cmd_index = &H1
+            cmd_index = PN532_INIAT
             PN532_cmd()
         End If
     End Sub
@@ -380,8 +380,8 @@ Partial Public Class CardMgr
         suppresserr = False ' Allow ERROR messages to be displayed
         ' Group &H6D covers block commands: index 0 authenticates, 1 reads, 2 writes the block in
         ' BlockAdd.
-        cmd_group = &H6D
-        cmd_index = &H2
+        cmd_group = CMD_MIFAR
+        cmd_index = BLK_WRIT
         BlockAdd = block
         ' Execute Command
         PN532_cmd()
@@ -390,8 +390,8 @@ Partial Public Class CardMgr
 
     Private Sub ReadBlock(ByVal block As Byte)
         suppresserr = False ' Allow ERROR messages to be displayed
-        cmd_group = &H6D
-        cmd_index = &H1
+        cmd_group = CMD_MIFAR
+        cmd_index = BLK_READ
         BlockAdd = block
 
         PN532_cmd()
@@ -399,8 +399,8 @@ Partial Public Class CardMgr
     ' Routine to Authenticate the block that will be written to
     Private Sub Authenticate_cmd(ByVal block As Byte)
         suppresserr = False ' Allow ERROR messages to be displayed
-        cmd_group = &H6D
-        cmd_index = &H0
+        cmd_group = CMD_MIFAR
+        cmd_index = BLK_AUTH
         BlockAdd = block
         ' Execute Command
         PN532_cmd()
@@ -409,8 +409,8 @@ Partial Public Class CardMgr
     ' Inlist PassiveTarget routine
     Private Sub InListPassiveTarget_cmd()
         suppresserr = False ' Allow ERROR messages to be displayed
-        cmd_group = &H69
-        cmd_index = &H0
+        cmd_group = CMD_INIAT
+        cmd_index = INPASSIVE
         PN532_cmd()
     End Sub
 
@@ -418,8 +418,8 @@ Partial Public Class CardMgr
     Private Sub InRelease_cmd()   ' call after baddtag is detectd
         ' The release reply is not checked, so a bad tag does not raise a second error box.
         suppresserr = True  ' Suppress ERROR messages
-        cmd_group = &H69
-        cmd_index = &H1
+        cmd_group = CMD_INIAT
+        cmd_index = TGRELEASE
         PN532_cmd()
     End Sub
 
@@ -496,7 +496,7 @@ Partial Public Class CardMgr
                 Next ' Ldx
             Next ' Kdx
             ' Updage Screen based on which tag is down
-            If sectorval = 1 Then
+            If sectorval = CUST_SECTOR Then
                 TagCustData()
             Else
                 TagGameData()
