@@ -189,10 +189,10 @@ Partial Public Class CardMgr
         PIN = ""
         For tempbyte = 2 To 5
             UID = UID & Hex(NumArray(tempbyte)).PadLeft(2, "0")
-            ' Each UID byte gives one PIN character: low nibble mod 10, offset by LCS. Example:
-            ' &H3C gives nibble 12, digit 2, character code LCS + 2.
+            ' Each UID byte gives one PIN character: low nibble mod 10, offset by &H30, the code of
+            ' "0". Example: &H3C gives nibble 12, digit 2, character "2".
             pinbytes(tempbyte) = NumArray(tempbyte) And &HF 'remove the MSD then add hex number to locale char set which contains numbers greater than 9
-            pinbytes(tempbyte) = (pinbytes(tempbyte) Mod 10) + LCS
+            pinbytes(tempbyte) = (pinbytes(tempbyte) Mod 10) + &H30
         Next
 
 
@@ -675,7 +675,7 @@ Partial Public Class CardMgr
         Select Case MsgBox("Erase all data from this Card?" & Chr(13) & Chr(10) & "Transactions will not be recorded on the log!", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Erase Tag Data")
             Case MsgBoxResult.No
             Case MsgBoxResult.Yes
-                Array.Clear(SectorRa, 0, LCS)
+                Array.Clear(SectorRa, 0, &H30)
                 noread_flag = True
                 SellClearF = False
                 ProgressBar1.Value = 0
@@ -705,7 +705,7 @@ Partial Public Class CardMgr
         Dim ascii = System.Text.Encoding.ASCII
         Dim phone As String = New String(PhoneMTB.Text.Where(AddressOf Char.IsDigit).ToArray())
         Timer1.Enabled = False
-        Array.Clear(SectorRa, 0, LCS)
+        Array.Clear(SectorRa, 0, &H30)
         ascii.GetBytes(TagNameMTB.Text.PadRight(16), 0, 16, SectorRa, 0)
         ascii.GetBytes(Format(Today, "MM/dd/yyyy"), 0, 10, SectorRa, &H10)
         SectorRa(30) = GameMode
@@ -734,7 +734,7 @@ Partial Public Class CardMgr
     ''' tells WriteLogLine a sale from a clear.
     ''' </summary>
     Private Sub WriteGameSector(paid As Integer, used As Integer, sale As Boolean)
-        Array.Clear(SectorRa, 0, LCS)
+        Array.Clear(SectorRa, 0, &H30)
         SectorRa(0) = paid And &HFF
         SectorRa(1) = (paid >> 8) And &HFF
         Load_CtrlBits()
@@ -747,7 +747,7 @@ Partial Public Class CardMgr
     Private Sub ClearAllBtn_Click(sender As Object, e As EventArgs) Handles ClearAllBtn.Click
         Dim tempbyte As Byte
         Timer1.Enabled = False
-        Array.Clear(SectorRa, 0, LCS)
+        Array.Clear(SectorRa, 0, &H30)
         clearallf = True
         noread_flag = True
         For tempbyte = CUST_SECTOR To CUST_SECTOR + GameComboBox.Items.Count

@@ -47,12 +47,12 @@ Partial Public Class CardMgr
     Public Function HexText2Byte(ByVal ParamArray args() As Byte) As Byte
         ' The mask keeps the value within 0 to 31 before the letter check; values above 16 are
         ' pulled down by 7 so letter digits follow the number digits.
-        args(0) = (args(0) - LCS) And 31
+        args(0) = (args(0) - &H30) And 31
         If args(0) > 16 Then args(0) -= 7
         ' High nibble goes first so adding the low nibble forms the whole byte.
         args(0) = args(0) << 4
         'RXarray text is 01 not 0100
-        args(1) = (args(1) - LCS) And 31
+        args(1) = (args(1) - &H30) And 31
         If args(1) > 16 Then args(1) -= 7
         Return (args(0) + args(1))
     End Function
@@ -478,7 +478,7 @@ Partial Public Class CardMgr
         Dim bkadd As Byte
         idx = sectorval * 4
         ' Clear Sector Array before reading
-        Array.Clear(SectorRa, 0, LCS)
+        Array.Clear(SectorRa, 0, &H30)
         ' Fill Sector data
         jdx = 0
         Authenticate_cmd(idx)
