@@ -453,7 +453,7 @@ Partial Public Class CardMgr
     ''' Runs on every Timer1 tick and blinks LED1 by toggling the radio button; "Paused" forces red
     ''' after the toggle.
     ''' </summary>
-    Private Sub Poll_RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         If Poll_RadioButton.Checked = False Then
             Poll_RadioButton.Checked = True
             If PollBtn.Text = "Polling" Then LED1.BackColor = Color.Lime
@@ -613,7 +613,7 @@ Partial Public Class CardMgr
         ClearAllBtn.Enabled = True
     End Sub
 
-    Private Sub Round_ChBx_CheckedChanged(sender As Object, e As EventArgs) Handles DiscountExt_ChBx.CheckedChanged
+    Private Sub DiscountExt_ChBx_CheckedChanged(sender As Object, e As EventArgs) Handles DiscountExt_ChBx.CheckedChanged
 
         If (DiscountExt_ChBx.Checked) Then
             XClayLabel.Visible = True

@@ -3,7 +3,7 @@ Imports System.IO
 Public Class LogForm
   Public Shared fileNameWithPath As String = Application.StartupPath & "\Logfile.txt"
 
-    Private Sub BtnRead_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRead.Click
+    Private Sub BtnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRead.Click
         FormName()
         Dim line As String = ""
         Dim TrTotal, LogAmt As Double
@@ -76,7 +76,7 @@ Public Class LogForm
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
+    Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
         Me.Close()
     End Sub
 

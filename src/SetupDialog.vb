@@ -185,7 +185,7 @@ Public Class SetupDialog
         My.Settings.erasenable = Erase_en.Checked
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles ClrLogBtn.Click
+    Private Sub ClrLogBtn_Click(sender As System.Object, e As System.EventArgs) Handles ClrLogBtn.Click
 
         Dim response = MsgBox("Do you want to erase the entire log file?" & vbCrLf & "You should export the log before erasing!" & vbCrLf & "if you click Yes, a copy of the log will be saved to 'C:\EZPull\Logs\'", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "Erase Log File!")
         If response = MsgBoxResult.Yes Then
