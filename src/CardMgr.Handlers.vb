@@ -45,9 +45,8 @@ Partial Public Class CardMgr
     ''' </summary>
     Private Sub TagGameData()
 
-        Dim InitialBalance, BalanceDifference As Integer
+        Dim BalanceDifference As Integer
         Dim tempbyte As Byte
-        InitialBalance = 0
         BalanceDifference = 0
         ' Little-endian in bytes 0–1: SectorRa(0)=&H2C and SectorRa(1)=&H01 give 300. Used shots
         ' sit in bytes 32–33 the same way.
@@ -146,12 +145,9 @@ Partial Public Class CardMgr
     ''' </summary>
     Public Sub PollForTag()
 
-        Dim BytesRead, TagStatus() As Byte
-
         InListPassiveTarget_cmd()
         If PN532_errflag = False Then
-            TagStatus = NumArray
-            If TagStatus(1) = &H1 Then
+            If NumArray(1) = &H1 Then
                 If maifare_in = False Then TagIn()
             Else
                 InRelease_cmd()
@@ -178,8 +174,7 @@ Partial Public Class CardMgr
     ''' every exit path.
     ''' </summary>
     Private Sub TagIn()
-        Dim tempbyte, pinbytes(8), gamesettable, first, last, TargetsToPercent As Byte
-        Dim origFreeText, OldStatus, oldUseShots As String
+        Dim tempbyte, pinbytes(8), gamesettable As Byte
         maifare_in = True
         ' 400 ms ticks while a card is present; NoTagPoll sets 200 ms.
         Timer1.Interval = T1_LONG_INTERVAL
@@ -222,15 +217,13 @@ Partial Public Class CardMgr
                     If PN532_errflag Then Timer1.Enabled = True : Exit Sub
                 Next
 
-                OldStatus = GameComboBox.Items(lastgameindex)
-                GameComboBox.Text = OldStatus
+                GameComboBox.Text = GameComboBox.Items(lastgameindex)
             Else
                 ' Moving to the last game and back makes index 0 fire even when it was already selected.
                 GameComboBox.SelectedIndex = gamesettable
                 GameComboBox.SelectedIndex = 0
                 If PN532_errflag Then Timer1.Enabled = True : Exit Sub
-                OldStatus = GameComboBox.Items(0)
-                GameComboBox.Text = OldStatus
+                GameComboBox.Text = GameComboBox.Items(0)
             End If
 
             If PN532_errflag Then Timer1.Enabled = True : Exit Sub
@@ -367,7 +360,6 @@ Partial Public Class CardMgr
     End Sub
 
     Private Sub Stop_Poll()
-        Dim realError As Boolean = False
         Timer1.Enabled = False
 
         PollBtn.Text = "Paused"
@@ -557,8 +549,6 @@ Partial Public Class CardMgr
     ''' other GameMode leaves TargetPrice and PriceTextBox unchanged.
     ''' </summary>
     Sub LoadPrices()
-        Dim tempindex, OldTargetType As Byte
-
         If MemberChBx.Checked = False And YouthChBx.Checked = False Then
             Select Case GameMode
                 Case 0

@@ -93,7 +93,6 @@ Partial Public Class CardMgr
         Dim errstr As String
         Dim errmsg As String
         Dim Title As String
-        Dim simple As Object
 
         ' Title shows the first three reply bytes as dash-separated hex, e.g. "23-40-14".
         idx = (System.BitConverter.ToString(NumArray, 0, 3))
@@ -112,7 +111,7 @@ Partial Public Class CardMgr
         Title = "Error: " + idx
         'Midflight changed my mind on logging errors.
         'simply too much log data when it occurs. So it wasn't.
-        simple = MsgBox(errmsg, MsgBoxStyle.Critical, Title)
+        MsgBox(errmsg, MsgBoxStyle.Critical, Title)
         ' The box is shown before discarding input, so bytes that come in while it is open are
         ' thrown away too; clearing NumArray stops the error frame from passing as a later reply.
         COMPort.DiscardInBuffer()
@@ -505,8 +504,6 @@ Partial Public Class CardMgr
     End Sub
 
     Private Sub TagCustData()
-        Dim tmp As String
-        Dim tmp3 As String
         Dim phonentmp As String
         ' Customer sector layout: name 0 to 15, last date 16 to 25, last game index 30, membership
         ' 31, phone 32 to 41.
@@ -518,11 +515,9 @@ Partial Public Class CardMgr
         If SectorRa(31) = &H2 Then YouthChBx.Checked = True
 
 
-        tmp3 = Encoding.ASCII.GetString(SectorRa, 0, 16)
-        TagNameMTB.Text = tmp3
+        TagNameMTB.Text = Encoding.ASCII.GetString(SectorRa, 0, 16)
 
-        tmp = Encoding.ASCII.GetString(SectorRa, &H10, 10)
-        LastDate_TextBox.Text = tmp
+        LastDate_TextBox.Text = Encoding.ASCII.GetString(SectorRa, &H10, 10)
 
         ' phone number
         phonentmp = Encoding.ASCII.GetString(SectorRa, &H20, 10)

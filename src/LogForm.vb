@@ -62,11 +62,8 @@ Public Class LogForm
     End Sub
 
     Private Sub ExportLog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExport.Click
-        Dim fName As String = Me.Text
         ' Short-date separators would be read as folder separators in the suggested file name.
-        Dim fName2 As String = fName.Replace("/", "")
-        Dim fName3 As String = fName2.Trim
-        SaveFileDialog1.FileName = fName3 & ".txt"
+        SaveFileDialog1.FileName = Me.Text.Replace("/", "").Trim & ".txt"
 
         Dim result As System.Windows.Forms.DialogResult = SaveFileDialog1.ShowDialog()
         If result = Windows.Forms.DialogResult.OK Then
