@@ -768,9 +768,9 @@ Partial Public Class CardMgr
             ActiveStr = String.Join("|", UID, added, day, GameComboBox.Text, TagNameMTB.Text.Trim, PhoneMTB.Text)
             RecentTextBox.AppendText(ActiveStr & vbCrLf)
         End If
-        Dim sw3 As New System.IO.StreamWriter(RecentfileWithPath, False)
-        sw3.Write(RecentTextBox.Text)
-        sw3.Close()
+        Dim writer As New System.IO.StreamWriter(RecentfileWithPath, False)
+        writer.Write(RecentTextBox.Text)
+        writer.Close()
     End Sub
 
     ''' <summary>

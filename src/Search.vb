@@ -13,16 +13,16 @@ Public Class Search
         ' Only trailing spaces are trimmed, so leading spaces must also appear in the log text.
         Dim SearchFor As String = RTrim(LCase(NameSearch.Text))
         ' The log is reread on every search; a missing file reads as an empty one.
-        Using objReader2 As New StreamReader(If(File.Exists(RecentfileWithPath), File.OpenRead(RecentfileWithPath), Stream.Null))
+        Using reader As New StreamReader(If(File.Exists(RecentfileWithPath), File.OpenRead(RecentfileWithPath), Stream.Null))
             Do
-                FoundLine = objReader2.ReadLine
+                FoundLine = reader.ReadLine
                 If FoundLine Is Nothing Then
                     Exit Do
                 End If
-                Dim DA() As String = Split(FoundLine, "|")
+                Dim fields() As String = Split(FoundLine, "|")
                 ' The name is the fifth "|" field; a line with fewer than five fields throws here
                 ' and ends the search.
-                Dim FoundName = LCase(DA(4).Replace("|", "").Trim)
+                Dim FoundName = LCase(fields(4).Replace("|", "").Trim)
                 ' Both sides are lower-cased, so matching ignores case; an empty search term
                 ' matches every line.
                 If InStr(FoundName, SearchFor) > 0 Then
@@ -45,16 +45,16 @@ Public Class Search
     Private Sub FindbyUID()
         Dim FoundLine As String = ""
         Dim SearchFor As String = RTrim(LCase(UIDSerach.Text))
-        Using objReader2 As New StreamReader(If(File.Exists(RecentfileWithPath), File.OpenRead(RecentfileWithPath), Stream.Null))
+        Using reader As New StreamReader(If(File.Exists(RecentfileWithPath), File.OpenRead(RecentfileWithPath), Stream.Null))
             Do
-                FoundLine = objReader2.ReadLine
+                FoundLine = reader.ReadLine
                 If FoundLine Is Nothing Then
                     Exit Do
                 End If
-                Dim DA() As String = Split(FoundLine, "|")
+                Dim fields() As String = Split(FoundLine, "|")
                 ' The card UID is the first "|" field.
-                Dim FoundName = LCase(DA(0).Replace("|", "").Trim)
-                If InStr(FoundName, SearchFor) > 0 Then
+                Dim FoundUID = LCase(fields(0).Replace("|", "").Trim)
+                If InStr(FoundUID, SearchFor) > 0 Then
                     FoundTextBox.AppendText(FoundLine & vbCrLf)
                 End If
             Loop

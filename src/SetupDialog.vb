@@ -132,9 +132,9 @@ Public Class SetupDialog
         If response = MsgBoxResult.Yes Then
             ' user chose Yes.
             CardMgr.RecentTextBox.Clear()
-            Dim sw3 As New System.IO.StreamWriter(CardMgr.RecentfileWithPath, False)
-            sw3.Write(CardMgr.RecentTextBox.Text)
-            sw3.Close()
+            Dim writer As New System.IO.StreamWriter(CardMgr.RecentfileWithPath, False)
+            writer.Write(CardMgr.RecentTextBox.Text)
+            writer.Close()
             ClrRecentBtn.Enabled = False
         End If
 
