@@ -803,19 +803,19 @@ Partial Public Class CardMgr
     ''' station 5 gives &amp;H25 in byte 18.
     ''' </summary>
     Private Sub Load_CtrlBits()
-        Dim tempByte2, tempByte1 As Byte
-        tempByte1 = 0
+        Dim delayBits, flagBits As Byte
+        flagBits = 0
         ' Shifting a Byte drops bits above bit 7, so only delays 0–15 survive the round trip.
-        tempByte2 = System.Convert.ToByte(SoloDelayNUD.Value) << 4
+        delayBits = System.Convert.ToByte(SoloDelayNUD.Value) << 4
 
         If VoiceChBx.Checked Then
-            tempByte1 = &H1
+            flagBits = &H1
             ' Byte 18 is written only with voice on; otherwise it keeps what was last read into
             ' the buffer.
             SectorRa(18) = ((System.Convert.ToInt64(FieldNUD.Value) And &HF) << 4) + (System.Convert.ToInt64(StationNUD.Value) And &HF)
         End If
-        If DiscountExt_ChBx.Checked Then tempByte1 = tempByte1 + &H8
-        SectorRa(16) = tempByte2 + tempByte1
+        If DiscountExt_ChBx.Checked Then flagBits = flagBits + &H8
+        SectorRa(16) = delayBits + flagBits
         SectorRa(17) = 0
 
     End Sub
