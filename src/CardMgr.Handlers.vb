@@ -768,9 +768,7 @@ Partial Public Class CardMgr
             ActiveStr = String.Join("|", UID, added, day, GameComboBox.Text, TagNameMTB.Text.Trim, PhoneMTB.Text)
             RecentTextBox.AppendText(ActiveStr & vbCrLf)
         End If
-        Dim writer As New System.IO.StreamWriter(RecentfileWithPath, False)
-        writer.Write(RecentTextBox.Text)
-        writer.Close()
+        IO.File.WriteAllText(RecentfileWithPath, RecentTextBox.Text)
     End Sub
 
     ''' <summary>
